@@ -1,0 +1,32 @@
+Namespace ErrorReporting
+    Class ErrorReporter
+
+        ''' <summary>
+        ''' Shared flag, so one setting applies to every report in the process.
+        ''' </summary>
+        Private Shared mbmSilentMode As Boolean
+
+        Friend Shared Sub SetSilentMode(bmSet As Boolean)
+            mbmSilentMode = bmSet
+        End Sub
+
+        ''' <summary>
+        ''' Writes the version and full exception text to the console in silent mode, or to a dialog
+        ''' otherwise. Both modes then call ExceptionNotifier.Terminate.
+        ''' </summary>
+        Friend Shared Sub ShowError(objException As Exception)
+            Dim strMessage As String = "UNHANDLED EXCEPTION"
+            strMessage = strMessage & vbNewLine & "-----------------------"
+            strMessage = strMessage & vbNewLine & "Version: " & System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString
+            strMessage = strMessage & vbNewLine & "Exception: " & objException.ToString
+            If mbmSilentMode Then
+                Console.WriteLine(strMessage)
+            Else
+                MessageBox.Show(strMessage, "Unhandled Exception", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+
+            ExceptionNotifier.Terminate()
+        End Sub
+
+    End Class
+End Namespace

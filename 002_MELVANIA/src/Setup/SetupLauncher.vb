@@ -1,0 +1,515 @@
+Imports System.ComponentModel
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.InteropServices
+Imports System.Security.AccessControl
+Imports System.Security.Principal
+Imports System.Threading
+Imports Localization
+Imports Localization2
+Imports ErrorReporting
+Imports InstallerWizard
+Imports Firewall
+
+Namespace Setup
+Friend Module SetupLauncher
+
+#Region "変数"
+
+  Private mobjMutex As Mutex
+  Private WithEvents mobjBackgroundWorker As BackgroundWorker
+
+#End Region
+
+#Region "メインプログラム"
+
+  <STAThread()>
+  Friend Sub Main()
+
+    Try
+
+      'アセンブリの解決
+      AddHandler AppDomain.CurrentDomain.AssemblyResolve, AddressOf ResolveAssembly
+
+      '二重起動チェック
+      CheckDuplexStartUp()
+
+      Dim blnConvertOldBin As Boolean
+      Dim blnAutoExec As Boolean
+      Dim blnExitWithoutExec As Boolean
+      Dim enmInstallMode As InstallMode
+      Dim regKey As Microsoft.Win32.RegistryKey
+      Dim strInstallDir As String
+
+      Dim strCurrentVersion As String = Assembly.GetExecutingAssembly().GetName().Version.ToString()
+
+      '言語の設定
+      InitializeLanguage()
+
+      'リリースモード
+      Dim blnReleaseMode As Boolean = ExceptionNotifier.HasCommandLineArgument("ReleaseMode")
+      ErrorReporter.SetSilentMode(blnReleaseMode)
+
+      Dim blnDebugMode As Boolean = ExceptionNotifier.HasCommandLineArgument("DebugMode")
+
+      '必要なフレームワークがインストールされているか確認
+      CheckFramework()
+
+      'ヘルプ表示
+      If ExceptionNotifier.HasCommandLineArgument("/?") OrElse ExceptionNotifier.HasCommandLineArgument("/help") Then
+        MessageBox.Show("使用方法: Setup.exe [ReleaseMode] [DebugMode]", "RallaLin Setup (" + strCurrentVersion + ")", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ExceptionNotifier.ExitApplication()
+      End If
+
+      strInstallDir = String.Empty
+      regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\RallaLin")
+      If IsNothing(regKey) Then
+        Using k = Microsoft.Win32.RegistryKey.OpenBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, Microsoft.Win32.RegistryView.Registry32)
+          regKey = k.OpenSubKey("SOFTWARE\RallaLin")
+          If IsNothing(regKey) Then
+            enmInstallMode = InstallMode.None
+          Else
+            enmInstallMode = InstallMode.Wow6432
+          End If
+        End Using
+      Else
+        enmInstallMode = InstallMode.Native
+      End If
+
+      Select Case enmInstallMode
+        Case InstallMode.None
+          '新規インストール
+          strInstallDir = ExceptionNotifier.GetSetting(Of String)("ProgramFiles64", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\RallaLin")
+          blnConvertOldBin = ExceptionNotifier.GetSetting(Of Boolean)("ConvertOldBin", False)
+          blnAutoExec = ExceptionNotifier.GetSetting(Of Boolean)("AutoExec", True)
+          blnExitWithoutExec = ExceptionNotifier.GetSetting(Of Boolean)("ExitWithoutExec", False)
+        Case InstallMode.Native, InstallMode.Wow6432
+          'インストール済み
+          strInstallDir = CStr(regKey.GetValue("InstallDir", String.Empty))
+          blnConvertOldBin = False
+          blnAutoExec = False
+          blnExitWithoutExec = CStr(regKey.GetValue("ExitWithoutExec", String.Empty)) = "true"
+      End Select
+      If IsNothing(regKey) = False Then
+        regKey.Dispose()
+        regKey = Nothing
+      End If
+
+      'DLLの展開
+      ExtractDlls()
+
+      mobjBackgroundWorker = New BackgroundWorker
+
+      '進捗状況を通知
+      mobjBackgroundWorker.WorkerReportsProgress = True
+
+      If blnReleaseMode = True Then
+
+        'インストール実行
+        StartBackgroundInstall(strCurrentVersion, enmInstallMode, strInstallDir, blnConvertOldBin, blnAutoExec, blnExitWithoutExec)
+
+        'インストール完了を待つ
+        WaitForInstall()
+        Return
+
+      End If
+
+      Application.EnableVisualStyles()
+      Application.SetCompatibleTextRenderingDefault(False)
+
+      '前面に表示
+      AppStartup.BringToFront()
+
+      Using clsFRM As New SetupForm(strCurrentVersion, enmInstallMode, blnDebugMode, strInstallDir, blnConvertOldBin, blnAutoExec, blnExitWithoutExec, mobjBackgroundWorker)
+        clsFRM.ShowDialog()
+      End Using
+
+    Catch exThrough1 As Exception
+      ErrorReporter.ShowError(exThrough1)
+
+    End Try
+
+  End Sub
+
+#End Region
+
+#Region "二重起動チェック"
+
+  ''' <summary>
+  ''' 二重起動チェック
+  ''' </summary>
+  ''' <remarks></remarks>
+  Private Sub CheckDuplexStartUp()
+    mobjMutex = New Mutex(True, "RallaLin_Install_2.14")
+
+    '二重起動をチェックする
+    If mobjMutex.WaitOne(0, False) = False Then
+      MessageBox.Show("すでに起動しています", "RallaLin", MessageBoxButtons.OK, MessageBoxIcon.Information)
+      ExceptionNotifier.ExitApplication()
+    End If
+  End Sub
+
+#End Region
+
+#Region "動作に必要なフレームワークがインストールされているかを確認"
+  ''' <summary>
+  ''' 動作に必要なフレームワークがインストールされているかを確認
+  ''' </summary>
+  ''' <remarks></remarks>
+  Private Sub CheckFramework()
+
+    'OSのバージョンチェック
+    If ExceptionNotifier.IsWindowsXpSp3OrLater() = False Then
+      MessageBox.Show(LocalizationManager.Instance().Translate("MES_CIN_1003"), "RallaLin", MessageBoxButtons.OK, MessageBoxIcon.Error)
+      ExceptionNotifier.ExitApplication()
+    End If
+
+    '.NET 4.5.2のランタイムチェック
+    If ExceptionNotifier.Is452OrLater() = False Then
+      MessageBox.Show(String.Format(LocalizationManager.Instance().Translate("MES_CIN_1004"), "4.5.2"), "RallaLin", MessageBoxButtons.OK, MessageBoxIcon.Error)
+      ExceptionNotifier.ExitApplication()
+    End If
+
+    'Windows Vistaより前のOSの場合は続行するか確認する
+    If System.Environment.OSVersion.Platform <> PlatformID.Win32NT OrElse
+       System.Environment.OSVersion.Version.CompareTo(New Version(6, 0)) < 0 Then
+
+      'WindowsXP向け処理
+      Dim strMessage As String = LocalizationManager.Instance().Translate("MES_CIN_1001") + vbCrLf +
+             LocalizationManager.Instance().Translate("MES_CIN_1002") +
+             vbCrLf + vbCrLf + "※：.NET Framework 4.5.1は、Microsoft社よりダウンロード・インストールできます。" + vbCrLf + vbCrLf +
+             LocalizationManager.Instance().Translate("MES_CIN_1012")
+
+      If MessageBox.Show(strMessage, "RallaLin", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
+        ExceptionNotifier.ExitApplication()
+      End If
+    End If
+  End Sub
+
+#End Region
+
+#Region "DLLの展開"
+  ''' <summary>
+  ''' DLLの展開
+  ''' </summary>
+  ''' <remarks></remarks>
+  Private Sub ExtractDlls()
+    Dim strExeDir As String
+
+    'exeファイルからdllを抽出する場合
+    Dim strTmpDir As String = ExceptionNotifier.GetTempPath() + "DLL"
+
+    'フォルダ作成
+    ExceptionNotifier.DeleteDirectory(strTmpDir)
+    ExceptionNotifier.CreateDirectory(strTmpDir)
+
+    'DLLの書き込み
+    ExceptionNotifier.ExtractZip(LocalizedResources.GetBinaryResource4(), strTmpDir)
+
+    strExeDir = Path.GetDirectoryName(Application.ExecutablePath)
+
+    '実行フォルダ内の同名ファイルを削除
+    For Each strFilePath As String In Directory.GetFiles(strTmpDir)
+      ExceptionNotifier.DeleteFile(strExeDir + "\" + Path.GetFileName(strFilePath))
+    Next
+  End Sub
+
+#End Region
+
+#Region "必要なDLLの解決"
+
+  ''' <summary>
+  ''' 必要なDLLの解決
+  ''' </summary>
+  ''' <param name="sender"></param>
+  ''' <param name="args"></param>
+  ''' <returns></returns>
+  Public Function ResolveAssembly(ByVal sender As Object, ByVal args As ResolveEventArgs) As Assembly
+    Try
+      Dim assmName As AssemblyName
+      Dim strTmpDir As String = ExceptionNotifier.GetTempPath() + "DLL"
+      assmName = New AssemblyName(args.Name)
+      If System.IO.File.Exists(strTmpDir + "\" + assmName.Name + ".dll") = True Then
+        Return System.Reflection.Assembly.LoadFile(strTmpDir + "\" + assmName.Name + ".dll")
+      End If
+      Return Nothing
+    Catch exThrough1 As Exception
+      ErrorReporter.ShowError(exThrough1)
+      Return Nothing
+    End Try
+
+  End Function
+
+#End Region
+
+#Region "言語の設定"
+
+  ''' <summary>
+  ''' 言語の設定
+  ''' </summary>
+  ''' <remarks></remarks>
+  Private Sub InitializeLanguage()
+    LocalizationManager.Instance().SetCulture(LocalizationManager.Instance().FindBestCulture())
+  End Sub
+
+#End Region
+
+#Region "インストール状態"
+
+  ''' <summary>
+  ''' インストール状態
+  ''' </summary>
+  Friend Enum InstallMode
+
+    ''' <summary>
+    ''' 未インストール
+    ''' </summary>
+    None = 0
+
+    ''' <summary>
+    ''' インストール済み
+    ''' </summary>
+    Native = 1
+
+    ''' <summary>
+    ''' 32ビット領域にインストール済み
+    ''' </summary>
+    Wow6432 = 2
+
+  End Enum
+
+#End Region
+
+#Region "RunWorkerAsync"
+
+#Region "RunAsync"
+
+  ''' <summary>
+  ''' RunWorkerAsync実行
+  ''' </summary>
+  ''' <param name="strCurrentVersion"></param>
+  ''' <param name="enmInstallMode"></param>
+  ''' <param name="strInstallDir"></param>
+  ''' <param name="blnAddDesktop"></param>
+  ''' <param name="blnAddStartMenu"></param>
+  ''' <param name="blnExitWithoutExec"></param>
+  ''' <remarks></remarks>
+  Friend Sub StartBackgroundInstall(ByVal strCurrentVersion As String, ByVal enmInstallMode As InstallMode, ByVal strInstallDir As String, ByVal blnAddDesktop As Boolean, ByVal blnAddStartMenu As Boolean, ByVal blnExitWithoutExec As Boolean)
+
+    mobjBackgroundWorker.RunWorkerAsync(New Object() {strCurrentVersion, enmInstallMode, strInstallDir, blnAddDesktop, blnAddStartMenu, blnExitWithoutExec})
+
+  End Sub
+
+#End Region
+
+#Region "WaitFor"
+
+  ''' <summary>
+  ''' インストール完了待ち
+  ''' </summary>
+  ''' <remarks></remarks>
+  Private Sub WaitForInstall()
+
+    'すべての作業が終わるのを待ちます。
+    While mobjBackgroundWorker.IsBusy
+      Threading.Thread.Sleep(100)
+
+    End While
+
+  End Sub
+
+#End Region
+
+#End Region
+
+#Region "インストール実行処理"
+
+  ''' <summary>
+  ''' インストール実行処理
+  ''' </summary>
+  ''' <param name="sender"></param>
+  ''' <param name="e"></param>
+  ''' <remarks></remarks>
+  Private Sub mobjBackgroundWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles mobjBackgroundWorker.DoWork
+    Try
+
+      Dim blnAddStartMenu, blnAddDesktop, blnExitWithoutExec As Boolean
+      Dim enmInstallMode As InstallMode
+      Dim objDirInfo As DirectoryInfo
+      Dim objDirSecurity As DirectorySecurity
+      Dim objSid As SecurityIdentifier
+      Dim objProcess As Process
+
+      Dim args() As Object = CType(e.Argument, Object())
+
+      Dim strCommonProgramFilesPath, strProgramFilePath, strInstallDir, strClientDir As String
+
+      Dim strCurrentVersion As String = CType(args(0), String)
+      enmInstallMode = CType(args(1), InstallMode)
+      strInstallDir = CType(args(2), String)
+      blnAddDesktop = CType(args(3), Boolean)
+      blnAddStartMenu = CType(args(4), Boolean)
+      blnExitWithoutExec = CType(args(5), Boolean)
+
+      If ExceptionNotifier.DirectoryExists(strInstallDir) = False Then
+        Throw New ApplicationException("インストール先のディレクトリが存在しません（" + strInstallDir + "）")
+      End If
+
+      '実行ファイルのパス
+      strProgramFilePath = strInstallDir + "\RallaLin.exe"
+
+      '実行中の処理をすべて止めます。
+      ExceptionNotifier.StopRunningProcesses()
+
+      '分岐
+      Select Case enmInstallMode
+        Case InstallMode.None
+          '新規インストール
+        Case InstallMode.Native
+          'インストールフォルダ内のファイルを削除
+          ExceptionNotifier.ClearDirectory(strInstallDir)
+        Case InstallMode.Wow6432
+          '32ビット領域のインストール情報を削除
+          Using regBase = Microsoft.Win32.RegistryKey.OpenBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, Microsoft.Win32.RegistryView.Registry32)
+            regBase.DeleteSubKeyTree("SOFTWARE\RallaLin")
+          End Using
+          Using regBase = Microsoft.Win32.RegistryKey.OpenBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, Microsoft.Win32.RegistryView.Registry32)
+            regBase.DeleteSubKeyTree("SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\RallaLin Recorder")
+          End Using
+          If strInstallDir.StartsWith(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86)) Then
+            '古いインストールを削除してProgramFilesへ移す
+            ExceptionNotifier.StartProcess(RuntimeEnvironment.GetRuntimeDirectory() + "RegAsm.exe", "/unregister """ + strProgramFilePath + """", False)
+            If FirewallManager.Instance().AllowsExceptions(ComponentKind.FirewallProfile.DomainProfile) Then
+              FirewallManager.Instance().RemoveApplication(ComponentKind.FirewallProfile.DomainProfile, strProgramFilePath)
+            End If
+            If FirewallManager.Instance().AllowsExceptions(ComponentKind.FirewallProfile.PrivateProfile) Then
+              FirewallManager.Instance().RemoveApplication(ComponentKind.FirewallProfile.PrivateProfile, strProgramFilePath)
+            End If
+            If FirewallManager.Instance().AllowsExceptions(ComponentKind.FirewallProfile.PublicProfile) Then
+              FirewallManager.Instance().RemoveApplication(ComponentKind.FirewallProfile.PublicProfile, strProgramFilePath)
+            End If
+            ExceptionNotifier.DeleteDirectory(strInstallDir)
+            strInstallDir = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\RallaLin"
+            strProgramFilePath = strInstallDir + "\RallaLin.exe"
+          End If
+      End Select
+
+      mobjBackgroundWorker.ReportProgress(10)
+
+      'プログラムファイルの展開
+      ExceptionNotifier.CreateDirectory(strInstallDir)
+      ExceptionNotifier.ExtractZip(LocalizedResources.GetBinaryResource1(), strInstallDir)
+
+      '登録
+      objProcess = ExceptionNotifier.StartProcess(RuntimeEnvironment.GetRuntimeDirectory() + "RegAsm.exe", "/codebase """ + strProgramFilePath + """", False)
+
+      'アンインストーラの配置
+      ExceptionNotifier.WriteBinaryFile(LocalizedResources.GetBinaryResource6(), strInstallDir + "\Uninstall.bat")
+
+      mobjBackgroundWorker.ReportProgress(20)
+
+      'ユーティリティの展開
+      ExceptionNotifier.CreateDirectory(strInstallDir + "\Utility")
+      ExceptionNotifier.ExtractZip(LocalizedResources.GetBinaryResource2(), strInstallDir + "\Utility")
+      ExceptionNotifier.WriteTextFile(LocalizedResources.GetStringResource1(), strInstallDir + "\Utility\Install.bat")
+      ExceptionNotifier.WriteTextFile(LocalizedResources.GetStringResource2(), strInstallDir + "\Utility\Uninstall.bat")
+
+      mobjBackgroundWorker.ReportProgress(30)
+
+      ExceptionNotifier.CreateDirectory(strInstallDir + "\HidePrg")
+      ExceptionNotifier.ExtractZip(LocalizedResources.GetBinaryResource5(), strInstallDir + "\HidePrg")
+
+      mobjBackgroundWorker.ReportProgress(40)
+
+      strCommonProgramFilesPath = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\RallaLin"
+      ExceptionNotifier.CreateDirectory(strCommonProgramFilesPath)
+
+      '権限を与える
+      objDirInfo = New DirectoryInfo(strCommonProgramFilesPath)
+      objDirSecurity = objDirInfo.GetAccessControl(AccessControlSections.All)
+      objSid = New SecurityIdentifier(WellKnownSidType.WorldSid, Nothing)
+      objDirSecurity.SetAccessRule(New System.Security.AccessControl.FileSystemAccessRule(objSid, FileSystemRights.FullControl, InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, PropagationFlags.None, AccessControlType.Allow))
+      objDirInfo.SetAccessControl(objDirSecurity)
+
+      mobjBackgroundWorker.ReportProgress(50)
+
+      strClientDir = ExceptionNotifier.GetLoginUserAppDataPath() + "\RallaLin"
+      ExceptionNotifier.CreateDirectory(strClientDir)
+
+      ExceptionNotifier.WriteFile(strClientDir + "\RallaLin.ini", "https://www.recorder-vendor.example/")
+      ExceptionNotifier.CreateShortcut(strClientDir + "\RallaLin Recorder.lnk", strProgramFilePath)
+
+      mobjBackgroundWorker.ReportProgress(60)
+
+      'ショートカット作成(デスクトップ)
+      If blnAddDesktop OrElse
+        System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) + "\RallaLin Recorder.lnk") Then
+        ExceptionNotifier.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) + "\RallaLin Recorder.lnk", strProgramFilePath)
+      End If
+
+      'ショートカット作成(スタートアップ)
+      If blnAddStartMenu OrElse
+        System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\RallaLin Recorder.lnk") Then
+        ExceptionNotifier.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\RallaLin Recorder.lnk", strProgramFilePath)
+      End If
+
+      mobjBackgroundWorker.ReportProgress(70)
+
+      'インストール情報の書き込み
+      Using regKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\RallaLin")
+        regKey.SetValue("InstallDir", strInstallDir)
+        regKey.SetValue("Version", strCurrentVersion)
+        If blnExitWithoutExec Then
+          regKey.SetValue("ExitWithoutExec", "true")
+        End If
+      End Using
+
+      mobjBackgroundWorker.ReportProgress(80)
+
+      'アンインストール情報の書き込み
+      Using regKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\RallaLin Recorder")
+        regKey.SetValue("DisplayName", "RallaLin Recorder")
+        regKey.SetValue("DisplayIcon", strInstallDir + "\RallaLin.ico")
+        regKey.SetValue("DisplayVersion", strCurrentVersion)
+        regKey.SetValue("URLInfoAbout", "https://www.recorder-vendor.example/")
+        regKey.SetValue("InstallLocation", strInstallDir)
+        regKey.SetValue("Publisher", "RallaLin")
+        regKey.SetValue("UninstallString", strInstallDir + "\Uninstall.bat")
+        regKey.SetValue("URLUpdateInfo", "https://www.recorder-vendor.example/")
+        regKey.SetValue("HelpLink", "https://www.recorder-vendor.example/")
+        regKey.SetValue("NoModify", 1)
+        regKey.SetValue("NoRepair", 1)
+      End Using
+
+      'ファイアウォールの例外登録
+      If FirewallManager.Instance().AllowsExceptions(ComponentKind.FirewallProfile.DomainProfile) Then
+        FirewallManager.Instance().AuthorizeApplication(ComponentKind.FirewallProfile.DomainProfile, strProgramFilePath, "RallaLin")
+      End If
+      If FirewallManager.Instance().AllowsExceptions(ComponentKind.FirewallProfile.PrivateProfile) Then
+        FirewallManager.Instance().AuthorizeApplication(ComponentKind.FirewallProfile.PrivateProfile, strProgramFilePath, "RallaLin")
+      End If
+      If FirewallManager.Instance().AllowsExceptions(ComponentKind.FirewallProfile.PublicProfile) Then
+        FirewallManager.Instance().AuthorizeApplication(ComponentKind.FirewallProfile.PublicProfile, strProgramFilePath, "RallaLin")
+      End If
+
+      mobjBackgroundWorker.ReportProgress(90)
+
+      '登録処理の終了を待つ
+      objProcess.WaitForExit(60000)
+
+      mobjBackgroundWorker.ReportProgress(100)
+      '少し待つ
+      System.Threading.Thread.Sleep(1000)
+
+
+    Catch exThrough1 As Exception
+      ErrorReporter.ShowError(exThrough1)
+
+    End Try
+
+  End Sub
+
+#End Region
+
+End Module
+End Namespace
