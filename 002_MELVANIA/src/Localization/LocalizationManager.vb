@@ -77,7 +77,7 @@ Class LocalizationManager
 
     End Sub
 
-    Public ReadOnly Property Languages As List(Of LanguagePack)
+    Public ReadOnly Property AvailableLanguages As List(Of LanguagePack)
         Get
             Return New List(Of LanguagePack)(Me._languages.Values)
         End Get

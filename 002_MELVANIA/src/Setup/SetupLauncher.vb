@@ -276,6 +276,16 @@ Friend Module SetupLauncher
     ''' </summary>
     Wow6432 = 2
 
+    ''' <summary>
+    ''' 更新（インストール済み）
+    ''' </summary>
+    Update = Native
+
+    ''' <summary>
+    ''' 再インストール（32ビット領域にインストール済み）
+    ''' </summary>
+    Reinstall = Wow6432
+
   End Enum
 
 #End Region

@@ -12,6 +12,14 @@ Partial Friend Class LicensePage
 
     Friend Event InstallRequested As InstallRequestedHandler
 
+    Friend Sub AddInstallRequested(ByVal handler As InstallRequestedHandler)
+        AddHandler InstallRequested, handler
+    End Sub
+
+    Friend Sub RemoveInstallRequested(ByVal handler As InstallRequestedHandler)
+        RemoveHandler InstallRequested, handler
+    End Sub
+
 #Region "Private Members"
     Private _plugInName As String
     Private _isMultiCoreInstall As Boolean
@@ -185,9 +193,9 @@ Partial Friend Class LicensePage
         ' Set after TranslateControl so that the formatted text with the plug-in name is what
         ' stays shown.
         Me.lblWelcomeText.Text = String.Format(LocalizationManager.Instance.Translate("welcome"), Me._plugInName)
-        ' Only the culture code "EN" gets the first licence text. Every other culture gets the
+        ' Only the culture code "en" gets the first licence text. Every other culture gets the
         ' second.
-        If LocalizationManager.Instance.CurrentCulture = "EN" Then
+        If LocalizationManager.Instance.CurrentCulture = "en" Then
             Me.txtLicense.Text = LocalizedResources.GetStringResource1()
         Else
             Me.txtLicense.Text = LocalizedResources.GetStringResource2()

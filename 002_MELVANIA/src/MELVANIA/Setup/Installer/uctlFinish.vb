@@ -6,6 +6,10 @@ Public Class uctlFinish
 
     Friend Event Finished(sender As Object, e As EventArgs)
 
+    Friend Sub AddCloseRequested(handler As FinishedEventHandler)
+        AddHandler Finished, handler
+    End Sub
+
     ''' <summary>
     ''' Seconds left; at one tick per 1000 ms the caption counts 5 to 0, and the sixth tick raises
     ''' Finished.
