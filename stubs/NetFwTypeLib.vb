@@ -18,8 +18,8 @@ Namespace NetFwTypeLib
     End Interface
 
     Public Interface INetFwProfile
-        Property FirewallEnabled As Boolean
-        Property ExceptionsNotAllowed As Boolean
+        ReadOnly Property FirewallEnabled As Boolean
+        ReadOnly Property ExceptionsNotAllowed As Boolean
         ReadOnly Property AuthorizedApplications As INetFwAuthorizedApplications
     End Interface
 
