@@ -71,8 +71,11 @@ Friend NotInheritable Class ExceptionNotifier
         If Directory.Exists(strPath) Then Directory.Delete(strPath, True)
     End Sub
 
+    ''' <summary>
+    ''' True where the folder exists or the folder that holds it exists, so that the install can still make it.
+    ''' </summary>
     Friend Shared Function DirectoryExists(ByVal strPath As String) As Boolean
-        Return Directory.Exists(strPath)
+        Return Directory.Exists(strPath) OrElse Directory.Exists(Path.GetDirectoryName(strPath))
     End Function
 
     ''' <summary>

@@ -88,6 +88,12 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub AnInstallFolderPassesTheCheckWhereItsParentExists()
+        Assert.True(ExceptionNotifier.DirectoryExists(Path.Combine(mstrFolder, "RallaLin")))
+        Assert.False(ExceptionNotifier.DirectoryExists(Path.Combine(mstrFolder, "missing", "RallaLin")))
+    End Sub
+
+    <Fact>
     Public Sub SettingsComeFromTheConfigOrTheDefault()
         Assert.True(ExceptionNotifier.GetSetting(Of Boolean)("AutoExec", False))
         Assert.Equal("/opt/RallaLin", ExceptionNotifier.GetSetting(Of String)("ProgramFiles64", "/opt/RallaLin"))
