@@ -66,6 +66,21 @@ Public Class WizardTests
     End Sub
 
     <Fact>
+    Public Sub AnInstallKeepsThePathChosenOnTheLicencePageForStartingTheProgram()
+        Using objForm As New SetupForm("9.8.7.6", SetupLauncher.InstallMode.None, False, "/opt/RallaLin", True, False, True, New BackgroundWorker)
+            objForm.Show()
+            Dim objPage As LicensePage = objForm.Controls.OfType(Of LicensePage)().Single()
+            objPage.txtInstallationPath.Text = "/srv/RallaLin"
+            ' Mono has no GetSystemMenu, so the install stops at DisableClose.
+            Try
+                GetType(SetupForm).GetMethod("StartInstallation", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(objForm, {objPage.InstallationPath, True, False, True})
+            Catch ex As TargetInvocationException
+            End Try
+            Assert.Equal("/srv/RallaLin", GetType(SetupForm).GetField("mstrInstallationPath", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(objForm))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LanguageMenuListsThePacksAndSwitchingRetranslatesThePage()
         Dim objPage As LicensePage = Show(NewLicensePage(False, "/opt/RallaLin"))
         Dim lstTexts As List(Of String) = objPage.mnuLanguages.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).ToList()

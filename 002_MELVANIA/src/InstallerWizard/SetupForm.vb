@@ -108,9 +108,9 @@ Friend Class SetupForm
 		Me.mblnInstallationRunning = True
 
 		Dim smenu As IntPtr = GetSystemMenu(Me.Handle, False)
-		' A uEnable value of 2 greys the system menu item out; EnableClose passes 0 to enable it
-		' again.
-		EnableMenuItem(smenu, &HF020, 2)
+		' &HF060 is the Close item; a uEnable value of 1 greys it out, and EnableClose passes 0 to
+		' enable it again.
+		EnableMenuItem(smenu, &HF060, 1)
 
 	End Sub
 
@@ -119,7 +119,7 @@ Friend Class SetupForm
 		Me.mblnInstallationRunning = False
 
 		Dim smenu As IntPtr = GetSystemMenu(Me.Handle, False)
-		EnableMenuItem(smenu, &HF020, 0)
+		EnableMenuItem(smenu, &HF060, 0)
 
 	End Sub
 
@@ -185,6 +185,9 @@ Friend Class SetupForm
 
 	Private Sub StartInstallation(ByVal installationPath As String, ByVal createDesktopShortcut As Boolean, ByVal createAutostartShortcut As Boolean, ByVal multiUserInstallation As Boolean)
 
+		' The finish page starts the program from the folder chosen for this installation.
+		Me.mstrInstallationPath = installationPath
+
 		If Not IsNothing(Me.mobjLicensePage) Then
 			' The handlers are detached before the page is removed, so a later resize no longer
 			' calls AdjustFormSize or starts a second installation.
@@ -244,7 +247,12 @@ Friend Class SetupForm
 
 		Try
 
-			ShowFinishPage()
+			' A failed installation ends in the error report instead of the finish page.
+			If IsNothing(e.Error) Then
+				ShowFinishPage()
+			Else
+				ErrorReporting.ErrorReporter.ShowError(e.Error)
+			End If
 
 		Catch ex As Exception
 

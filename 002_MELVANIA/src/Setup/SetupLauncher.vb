@@ -388,7 +388,7 @@ Friend Module SetupLauncher
           End Using
           If strInstallDir.StartsWith(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86)) Then
             '古いインストールを削除してProgramFilesへ移す
-            ExceptionNotifier.StartProcess(RuntimeEnvironment.GetRuntimeDirectory() + "RegAsm.exe", "/unregister """ + strProgramFilePath + """", False)
+            ExceptionNotifier.StartProcess(RuntimeEnvironment.GetRuntimeDirectory() + "RegAsm.exe", "/unregister """ + strProgramFilePath + """", True)
             If FirewallManager.Instance().AllowsExceptions(ComponentKind.FirewallProfile.DomainProfile) Then
               FirewallManager.Instance().RemoveApplication(ComponentKind.FirewallProfile.DomainProfile, strProgramFilePath)
             End If

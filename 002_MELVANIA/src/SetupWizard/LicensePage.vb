@@ -205,7 +205,7 @@ Partial Friend Class LicensePage
 
     Private Sub picLanguage_MouseDown(sender As Object, e As MouseEventArgs) Handles lblLanguage.MouseDown, picLanguage.MouseDown
         Try
-            Me.mnuLanguages.Show(Me.lblLanguage.PointToScreen(e.Location))
+            Me.mnuLanguages.Show(DirectCast(sender, Control).PointToScreen(e.Location))
         Catch ex As Exception
             ErrorReporter.ShowError(ex)
         End Try
