@@ -3,7 +3,6 @@ Imports ErrorReporting
 Imports LanguagePacks
 Imports Localization
 Imports Localization2
-Imports RsixdbLvqvxFe82UfM
 
 Namespace SetupWizard
 Partial Friend Class LicensePage
