@@ -12,7 +12,7 @@ Friend Class SetupForm
 
 #Region "Member"
 
-	Private mstrProductName As String
+	Private mstrCurrentVersion As String
 	Private mInstallMode As Setup.SetupLauncher.InstallMode
 	Private mblnAutoInstall As Boolean
 	Private mstrInstallationPath As String
@@ -30,11 +30,11 @@ Friend Class SetupForm
 
 #Region "Constructor"
 
-	Public Sub New(ByVal productName As String, ByVal installMode As Setup.SetupLauncher.InstallMode, ByVal autoInstall As Boolean, ByVal installationPath As String, ByVal createDesktopShortcut As Boolean, ByVal createAutostartShortcut As Boolean, ByVal multiUserInstallation As Boolean, ByVal backgroundWorker As System.ComponentModel.BackgroundWorker)
+	Public Sub New(ByVal currentVersion As String, ByVal installMode As Setup.SetupLauncher.InstallMode, ByVal autoInstall As Boolean, ByVal installationPath As String, ByVal createDesktopShortcut As Boolean, ByVal createAutostartShortcut As Boolean, ByVal multiUserInstallation As Boolean, ByVal backgroundWorker As System.ComponentModel.BackgroundWorker)
 
 		InitializeComponent()
 
-		Me.mstrProductName = productName
+		Me.mstrCurrentVersion = currentVersion
 		Me.mInstallMode = installMode
 		Me.mblnAutoInstall = autoInstall
 		Me.mstrInstallationPath = installationPath
@@ -43,7 +43,7 @@ Friend Class SetupForm
 
 		Me.mobjControlExpander = New MELVANIA.Setup.Installer.ControlExpander(Me)
 
-		Me.Text = ResourceStrings.ResourceStrings.GetString(962) & Me.mstrProductName
+		Me.Text = ResourceStrings.ResourceStrings.GetString(962) & Me.mstrCurrentVersion
 
 		' Only an update or reinstall with autoInstall skips the license page; a new installation
 		' always shows it.
@@ -127,7 +127,7 @@ Friend Class SetupForm
 
 		Dim blnUpdate As Boolean = (Me.mInstallMode = Setup.SetupLauncher.InstallMode.Update OrElse Me.mInstallMode = Setup.SetupLauncher.InstallMode.Reinstall)
 
-		Me.mobjLicensePage = New SetupWizard.LicensePage(Me.mstrProductName,
+		Me.mobjLicensePage = New SetupWizard.LicensePage(Me.mstrCurrentVersion,
 														  blnUpdate,
 														  installationPath,
 														  createDesktopShortcut,
@@ -195,7 +195,7 @@ Friend Class SetupForm
 			Me.mobjLicensePage.RemoveInstallRequested(AddressOf Me.LicensePage_InstallRequested)
 		End If
 
-		Me.mobjInstallationPage = New MELVANIA.Setup.Installer.uctlInstallation(mstrProductName)
+		Me.mobjInstallationPage = New MELVANIA.Setup.Installer.uctlInstallation(mstrCurrentVersion)
 		Me.mobjInstallationPage.Dock = DockStyle.Fill
 
 		Me.Controls.Add(Me.mobjInstallationPage)
@@ -216,7 +216,7 @@ Friend Class SetupForm
 			Me.mobjControlExpander.BeginResize(255)
 		End If
 
-		Setup.SetupLauncher.StartBackgroundInstall(Me.mstrProductName,
+		Setup.SetupLauncher.StartBackgroundInstall(Me.mstrCurrentVersion,
 														Me.mInstallMode,
 														installationPath,
 														createDesktopShortcut,
@@ -264,7 +264,7 @@ Friend Class SetupForm
 
 	Private Sub ShowFinishPage()
 
-		Me.mobjFinishPage = New MELVANIA.Setup.Installer.uctlFinish(Me.mstrProductName, Me.mblnAutoInstall)
+		Me.mobjFinishPage = New MELVANIA.Setup.Installer.uctlFinish(Me.mstrCurrentVersion, Me.mblnAutoInstall)
 
 		Me.mobjFinishPage.Dock = DockStyle.Fill
 		Me.mobjFinishPage.AddCloseRequested(AddressOf Me.FinishPage_CloseRequested)

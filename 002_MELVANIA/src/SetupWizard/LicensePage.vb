@@ -20,7 +20,7 @@ Partial Friend Class LicensePage
     End Sub
 
 #Region "Private Members"
-    Private _plugInName As String
+    Private _currentVersion As String
     Private _isMultiCoreInstall As Boolean
     Private _isPanelExpanderExecuted As Boolean
     Private _isTextBoxExpanderExecuted As Boolean
@@ -31,14 +31,14 @@ Partial Friend Class LicensePage
 
 #Region "Constructor"
 
-    Friend Sub New(ByVal plugInName As String, ByVal isMultiCoreInstall As Boolean, installationPath As String,
+    Friend Sub New(ByVal currentVersion As String, ByVal isMultiCoreInstall As Boolean, installationPath As String,
                    createDesktopShortcut As Boolean, createAutostartShortcut As Boolean,
                    multiUserInstallation As Boolean)
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
 
-        Me._plugInName = plugInName
+        Me._currentVersion = currentVersion
 
         ' Initialisierungen nach dem InitializeComponent()-Aufruf hinzufügen.
         Me._isMultiCoreInstall = isMultiCoreInstall
@@ -189,9 +189,9 @@ Partial Friend Class LicensePage
             End If
         Next
         LocalizationManager.Instance.TranslateControl(Me)
-        ' Set after TranslateControl so that the formatted text with the plug-in name is what
+        ' Set after TranslateControl so that the formatted text with the version is what
         ' stays shown.
-        Me.lblWelcomeText.Text = String.Format(LocalizationManager.Instance.Translate("welcome"), Me._plugInName)
+        Me.lblWelcomeText.Text = String.Format(LocalizationManager.Instance.Translate("welcome"), Me._currentVersion)
         ' Only the culture code "en" gets the first licence text. Every other culture gets the
         ' second.
         If LocalizationManager.Instance.CurrentCulture = "en" Then
