@@ -5,22 +5,22 @@ Partial Class LicensePage
 
     'UserControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
-    Protected Overrides Sub Dispose(ByVal e As Boolean)
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
-            If Not IsNothing(ControlExpander_LicensePanel) Then
-                ControlExpander_LicensePanel.Dispose()
-                ControlExpander_LicensePanel = Nothing
+            If Not IsNothing(_controlExpanderLicense) Then
+                _controlExpanderLicense.Dispose()
+                _controlExpanderLicense = Nothing
             End If
             If Not IsNothing(_controlExpanderSettings) Then
                 _controlExpanderSettings.Dispose()
                 _controlExpanderSettings = Nothing
             End If
 
-            If e AndAlso components IsNot Nothing Then
+            If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
         Finally
-            MyBase.Dispose(e)
+            MyBase.Dispose(disposing)
         End Try
     End Sub
 

@@ -21,17 +21,17 @@ Partial Friend Class LicensePage
 
 #Region "Private Members"
     Private _currentVersion As String
-    Private _isMultiCoreInstall As Boolean
+    Private _isUpdate As Boolean
     Private _isPanelExpanderExecuted As Boolean
     Private _isTextBoxExpanderExecuted As Boolean
-    Private ControlExpander_LicensePanel As ControlExpander
+    Private _controlExpanderLicense As ControlExpander
     Private _controlExpanderSettings As ControlExpander
 
 #End Region
 
 #Region "Constructor"
 
-    Friend Sub New(ByVal currentVersion As String, ByVal isMultiCoreInstall As Boolean, installationPath As String,
+    Friend Sub New(ByVal currentVersion As String, ByVal isUpdate As Boolean, installationPath As String,
                    createDesktopShortcut As Boolean, createAutostartShortcut As Boolean,
                    multiUserInstallation As Boolean)
 
@@ -41,15 +41,15 @@ Partial Friend Class LicensePage
         Me._currentVersion = currentVersion
 
         ' Initialisierungen nach dem InitializeComponent()-Aufruf hinzufügen.
-        Me._isMultiCoreInstall = isMultiCoreInstall
+        Me._isUpdate = isUpdate
 
-        Me.ControlExpander_LicensePanel = New ControlExpander(Me.pnlLicense)
+        Me._controlExpanderLicense = New ControlExpander(Me.pnlLicense)
 
         Me._controlExpanderSettings = New ControlExpander(Me.pnlSettings)
 
-        ' Multi-core installs hide the settings icon. Since they also skip the path check, the
+        ' Updates hide the settings icon. Since they also skip the path check, the
         ' settings panel never opens for them.
-        Me.picSettings.Visible = Not Me._isMultiCoreInstall
+        Me.picSettings.Visible = Not Me._isUpdate
 
         Me.txtInstallationPath.Text = installationPath
         Me.chkCreateDesktopShortcut.Checked = createDesktopShortcut
@@ -72,9 +72,9 @@ Partial Friend Class LicensePage
 
     Private Sub cmdInstall_Click(sender As Object, e As EventArgs) Handles cmdInstall.Click
         Try
-            ' Multi-core installs skip the path check. Otherwise an invalid path opens the
+            ' Updates skip the path check. Otherwise an invalid path opens the
             ' settings and focuses the path box instead of raising InstallRequested.
-            If Not Me._isMultiCoreInstall AndAlso Not ExceptionNotifier.IsValidPath(Me.InstallationPath) Then
+            If Not Me._isUpdate AndAlso Not ExceptionNotifier.IsValidPath(Me.InstallationPath) Then
                 MessageBox.Show(Me, LocalizationManager.Instance.Translate(""), Me.Parent.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Me.ShowSettings()
                 Me.txtInstallationPath.Focus()
@@ -239,7 +239,7 @@ Partial Friend Class LicensePage
                 Me._isPanelExpanderExecuted = True
                 Me.lnkLicense.Visible = False
                 Me.txtLicense.Visible = True
-                Me.ControlExpander_LicensePanel.BeginResize(Me.pnlLicense.Height + 100)
+                Me._controlExpanderLicense.BeginResize(Me.pnlLicense.Height + 100)
             End If
         Catch ex As Exception
             ErrorReporter.ShowError(ex)
@@ -256,7 +256,7 @@ Partial Friend Class LicensePage
             ' once.
             If Me._isTextBoxExpanderExecuted = False Then
                 Me._isTextBoxExpanderExecuted = True
-                Me.ControlExpander_LicensePanel.BeginResize(Me.pnlLicense.Height + 100)
+                Me._controlExpanderLicense.BeginResize(Me.pnlLicense.Height + 100)
             End If
         Catch ex As Exception
             ErrorReporter.ShowError(ex)
