@@ -4,10 +4,10 @@ Namespace ErrorReporting
         ''' <summary>
         ''' Shared flag, so one setting applies to every report in the process.
         ''' </summary>
-        Private Shared mbmSilentMode As Boolean
+        Private Shared mblnSilentMode As Boolean
 
-        Friend Shared Sub SetSilentMode(bmSet As Boolean)
-            mbmSilentMode = bmSet
+        Friend Shared Sub SetSilentMode(blnSilentMode As Boolean)
+            mblnSilentMode = blnSilentMode
         End Sub
 
         ''' <summary>
@@ -19,7 +19,7 @@ Namespace ErrorReporting
             strMessage = strMessage & vbNewLine & "-----------------------"
             strMessage = strMessage & vbNewLine & "Version: " & System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString
             strMessage = strMessage & vbNewLine & "Exception: " & objException.ToString
-            If mbmSilentMode Then
+            If mblnSilentMode Then
                 Console.WriteLine(strMessage)
             Else
                 MessageBox.Show(strMessage, "Unhandled Exception", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -57,12 +57,12 @@ Class LocalizationManager
         ' that value, so an unknown code would throw there.
         Call Me.SetCulture("de")
 
-        Dim lt As Integer
+        Dim referenceCount As Integer
 
         ' German is the reference pack: its entry count is the 100% baseline for every other pack.
         For Each element As LanguagePack In Me._languages.Values
             If element.CultureCode.Equals("de") Then
-                lt = Me.CountEntries(element.Data)
+                referenceCount = Me.CountEntries(element.Data)
             End If
         Next
 
@@ -71,7 +71,7 @@ Class LocalizationManager
             If element.CultureCode.Equals("de") Then
                 element.Percent = 100
             Else
-                element.Percent = Me.CalculatePercent(element.Data, lt)
+                element.Percent = Me.CalculatePercent(element.Data, referenceCount)
             End If
         Next
 
@@ -195,18 +195,18 @@ Class LocalizationManager
 
     End Function
 
-    Private Function CalculatePercent(ByVal pResourceName As String, ByVal lt As Integer) As Integer
+    Private Function CalculatePercent(ByVal pResourceName As String, ByVal pReferenceCount As Integer) As Integer
 
         Dim count As Integer = Me.CountEntries(pResourceName)
 
-        ' This also covers lt = 0, which would otherwise divide by zero below.
-        If count >= lt Then
+        ' This also covers pReferenceCount = 0, which would otherwise divide by zero below.
+        If count >= pReferenceCount Then
             Return 100
         End If
 
         ' Example: 150 of 200 entries gives 100 / 200 * 150 = 75. CInt rounds halves to even, so
         ' 62.5 becomes 62.
-        Return CInt(100 / lt * count)
+        Return CInt(100 / pReferenceCount * count)
 
     End Function
 

@@ -124,8 +124,8 @@ Friend Module SetupLauncher
         clsFRM.ShowDialog()
       End Using
 
-    Catch exThrough1 As Exception
-      ErrorReporter.ShowError(exThrough1)
+    Catch ex As Exception
+      ErrorReporter.ShowError(ex)
 
     End Try
 
@@ -233,8 +233,8 @@ Friend Module SetupLauncher
         Return System.Reflection.Assembly.LoadFile(strTmpDir + "\" + assmName.Name + ".dll")
       End If
       Return Nothing
-    Catch exThrough1 As Exception
-      ErrorReporter.ShowError(exThrough1)
+    Catch ex As Exception
+      ErrorReporter.ShowError(ex)
       Return Nothing
     End Try
 
@@ -512,8 +512,8 @@ Friend Module SetupLauncher
       System.Threading.Thread.Sleep(1000)
 
 
-    Catch exThrough1 As Exception
-      ErrorReporter.ShowError(exThrough1)
+    Catch ex As Exception
+      ErrorReporter.ShowError(ex)
 
     End Try
 
