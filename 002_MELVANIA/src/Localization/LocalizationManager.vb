@@ -139,7 +139,7 @@ Class LocalizationManager
 
         Dim xmldoc As New XmlDocument
 
-        xmldoc.LoadXml(Localization2.LocalizedResources.ResourceManager.GetString(lng.Data))
+        xmldoc.LoadXml(LocalizedResources.ResourceManager.GetString(lng.Data))
 
         Dim elementList As XmlNodeList = xmldoc.GetElementsByTagName("language")
 
@@ -189,7 +189,7 @@ Class LocalizationManager
 
         Dim xmldoc As New XmlDocument
 
-        xmldoc.LoadXml(Localization2.LocalizedResources.ResourceManager.GetString(pResourceName))
+        xmldoc.LoadXml(LocalizedResources.ResourceManager.GetString(pResourceName))
 
         Return xmldoc.GetElementsByTagName("language").Count
 

@@ -6,7 +6,6 @@ Imports System.Security.AccessControl
 Imports System.Security.Principal
 Imports System.Threading
 Imports Localization
-Imports Localization2
 Imports ErrorReporting
 Imports InstallerWizard
 Imports Firewall

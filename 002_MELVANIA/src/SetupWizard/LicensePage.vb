@@ -2,7 +2,6 @@ Imports MELVANIA.Setup.Installer
 Imports ErrorReporting
 Imports LanguagePacks
 Imports Localization
-Imports Localization2
 
 Namespace SetupWizard
 Partial Friend Class LicensePage

@@ -1,4 +1,4 @@
-Namespace Localization2
+Namespace Localization
 	
 	<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
 	 Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
