@@ -34,7 +34,7 @@ Namespace Localization
 		''' <summary>
 		'''   Sucht eine lokalisierte Ressource vom Typ System.Byte[].
 		''' </summary>
-		Friend ReadOnly Property GetBinaryResource1() As Byte()
+		Friend ReadOnly Property ProgramZip As Byte()
 			Get
 				Dim obj As Object = ResourceManager.GetObject(ResourceStrings.ResourceStrings.GetString(4454), resourceCulture)
 				Return CType(obj,Byte())
@@ -44,7 +44,7 @@ Namespace Localization
 		''' <summary>
 		'''   Sucht eine lokalisierte Ressource vom Typ System.Byte[].
 		''' </summary>
-		Friend ReadOnly Property GetBinaryResource2() As Byte()
+		Friend ReadOnly Property UtilityZip As Byte()
 			Get
 				Dim obj As Object = ResourceManager.GetObject(ResourceStrings.ResourceStrings.GetString(4474), resourceCulture)
 				Return CType(obj,Byte())
@@ -54,7 +54,7 @@ Namespace Localization
 		''' <summary>
 		'''   Sucht eine lokalisierte Ressource vom Typ System.Drawing.Bitmap.
 		''' </summary>
-		Friend ReadOnly Property GetImageResource1() As System.Drawing.Bitmap
+		Friend ReadOnly Property BannerImage As System.Drawing.Bitmap
 			Get
 				Dim obj As Object = ResourceManager.GetObject(ResourceStrings.ResourceStrings.GetString(4494), resourceCulture)
 				Return CType(obj,System.Drawing.Bitmap)
@@ -64,7 +64,7 @@ Namespace Localization
 		''' <summary>
 		'''   Sucht eine lokalisierte Ressource vom Typ System.Drawing.Bitmap.
 		''' </summary>
-		Friend ReadOnly Property GetImageResource2() As System.Drawing.Bitmap
+		Friend ReadOnly Property LanguageIcon As System.Drawing.Bitmap
 			Get
 				Dim obj As Object = ResourceManager.GetObject(ResourceStrings.ResourceStrings.GetString(4510), resourceCulture)
 				Return CType(obj,System.Drawing.Bitmap)
@@ -102,7 +102,7 @@ Namespace Localization
 		''' <summary>
 		'''   Sucht eine lokalisierte Ressource vom Typ System.Byte[].
 		''' </summary>
-		Friend ReadOnly Property GetBinaryResource4() As Byte()
+		Friend ReadOnly Property DllZip As Byte()
 			Get
 				Dim obj As Object = ResourceManager.GetObject(ResourceStrings.ResourceStrings.GetString(4590), resourceCulture)
 				Return CType(obj,Byte())
@@ -112,7 +112,7 @@ Namespace Localization
 		''' <summary>
 		'''   Sucht eine lokalisierte Ressource vom Typ System.Byte[].
 		''' </summary>
-		Friend ReadOnly Property GetBinaryResource5() As Byte()
+		Friend ReadOnly Property HidePrgZip As Byte()
 			Get
 				Dim obj As Object = ResourceManager.GetObject(ResourceStrings.ResourceStrings.GetString(4614), resourceCulture)
 				Return CType(obj,Byte())
@@ -221,7 +221,7 @@ Namespace Localization
 		''' <summary>
 		'''   Sucht eine lokalisierte Ressource vom Typ System.Byte[].
 		''' </summary>
-		Friend ReadOnly Property GetBinaryResource6() As Byte()
+		Friend ReadOnly Property UninstallBat As Byte()
 			Get
 				Dim obj As Object = ResourceManager.GetObject(ResourceStrings.ResourceStrings.GetString(4640), resourceCulture)
 				Return CType(obj,Byte())
@@ -231,7 +231,7 @@ Namespace Localization
 		''' <summary>
 		'''   Sucht eine lokalisierte Ressource vom Typ System.Drawing.Bitmap.
 		''' </summary>
-		Friend ReadOnly Property GetImageResource3() As System.Drawing.Bitmap
+		Friend ReadOnly Property SettingsIcon As System.Drawing.Bitmap
 			Get
 				Dim obj As Object = ResourceManager.GetObject(ResourceStrings.ResourceStrings.GetString(4662), resourceCulture)
 				Return CType(obj,System.Drawing.Bitmap)

@@ -203,7 +203,7 @@ Friend Module SetupLauncher
     ExceptionNotifier.CreateDirectory(strTmpDir)
 
     'DLLの書き込み
-    ExceptionNotifier.ExtractZip(LocalizedResources.GetBinaryResource4(), strTmpDir)
+    ExceptionNotifier.ExtractZip(LocalizedResources.DllZip, strTmpDir)
 
     strExeDir = Path.GetDirectoryName(Application.ExecutablePath)
 
@@ -407,26 +407,26 @@ Friend Module SetupLauncher
 
       'プログラムファイルの展開
       ExceptionNotifier.CreateDirectory(strInstallDir)
-      ExceptionNotifier.ExtractZip(LocalizedResources.GetBinaryResource1(), strInstallDir)
+      ExceptionNotifier.ExtractZip(LocalizedResources.ProgramZip, strInstallDir)
 
       '登録
       objProcess = ExceptionNotifier.StartProcess(RuntimeEnvironment.GetRuntimeDirectory() + "RegAsm.exe", "/codebase """ + strProgramFilePath + """", False)
 
       'アンインストーラの配置
-      ExceptionNotifier.WriteBinaryFile(LocalizedResources.GetBinaryResource6(), strInstallDir + "\Uninstall.bat")
+      ExceptionNotifier.WriteBinaryFile(LocalizedResources.UninstallBat, strInstallDir + "\Uninstall.bat")
 
       mobjBackgroundWorker.ReportProgress(20)
 
       'ユーティリティの展開
       ExceptionNotifier.CreateDirectory(strInstallDir + "\Utility")
-      ExceptionNotifier.ExtractZip(LocalizedResources.GetBinaryResource2(), strInstallDir + "\Utility")
+      ExceptionNotifier.ExtractZip(LocalizedResources.UtilityZip, strInstallDir + "\Utility")
       ExceptionNotifier.WriteTextFile(LocalizedResources.GetStringResource1(), strInstallDir + "\Utility\Install.bat")
       ExceptionNotifier.WriteTextFile(LocalizedResources.GetStringResource2(), strInstallDir + "\Utility\Uninstall.bat")
 
       mobjBackgroundWorker.ReportProgress(30)
 
       ExceptionNotifier.CreateDirectory(strInstallDir + "\HidePrg")
-      ExceptionNotifier.ExtractZip(LocalizedResources.GetBinaryResource5(), strInstallDir + "\HidePrg")
+      ExceptionNotifier.ExtractZip(LocalizedResources.HidePrgZip, strInstallDir + "\HidePrg")
 
       mobjBackgroundWorker.ReportProgress(40)
 

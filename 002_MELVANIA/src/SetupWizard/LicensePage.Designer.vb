@@ -116,7 +116,7 @@ Partial Class LicensePage
         'PictureBox1
         '
         Me.PictureBox1.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.PictureBox1.Image = Global.Localization.LocalizedResources.GetImageResource1()
+        Me.PictureBox1.Image = Global.Localization.LocalizedResources.BannerImage
         Me.PictureBox1.Location = New System.Drawing.Point(0, 12)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(520, 80)
@@ -150,7 +150,7 @@ Partial Class LicensePage
         '
         Me.picLanguage.Cursor = System.Windows.Forms.Cursors.Hand
         Me.picLanguage.Dock = System.Windows.Forms.DockStyle.Right
-        Me.picLanguage.Image = Global.Localization.LocalizedResources.GetImageResource2()
+        Me.picLanguage.Image = Global.Localization.LocalizedResources.LanguageIcon
         Me.picLanguage.Location = New System.Drawing.Point(152, 0)
         Me.picLanguage.Name = "picLanguage"
         Me.picLanguage.Size = New System.Drawing.Size(15, 15)
@@ -174,7 +174,7 @@ Partial Class LicensePage
         '
         Me.picSettings.Cursor = System.Windows.Forms.Cursors.Hand
         Me.picSettings.Dock = System.Windows.Forms.DockStyle.Right
-        Me.picSettings.Image = Global.Localization.LocalizedResources.GetImageResource3()
+        Me.picSettings.Image = Global.Localization.LocalizedResources.SettingsIcon
         Me.picSettings.Location = New System.Drawing.Point(212, 0)
         Me.picSettings.Name = "picSettings"
         Me.picSettings.Size = New System.Drawing.Size(21, 15)

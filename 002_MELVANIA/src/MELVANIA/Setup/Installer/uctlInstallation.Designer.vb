@@ -62,7 +62,7 @@ Partial Class uctlInstallation
         'PictureBox1
         '
         Me.PictureBox1.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.PictureBox1.Image = CType(Global.Localization.LocalizedResources.GetImageResource1(), System.Drawing.Image)
+        Me.PictureBox1.Image = Global.Localization.LocalizedResources.BannerImage
         Me.PictureBox1.Location = New System.Drawing.Point(0, 175)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(520, 80)
