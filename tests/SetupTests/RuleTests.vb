@@ -63,7 +63,7 @@ Public Class RuleTests
         Directory.CreateDirectory(Path.Combine(strTarget, "sub"))
         File.WriteAllText(Path.Combine(strTarget, "sub", "a.txt"), "old")
 
-        ExceptionNotifier.ExtractZip(MakeZip("sub/a.txt", "new"), strTarget)
+        SetupHelpers.ExtractZip(MakeZip("sub/a.txt", "new"), strTarget)
 
         Assert.Equal("new", File.ReadAllText(Path.Combine(strTarget, "sub", "a.txt")))
     End Sub
@@ -73,7 +73,7 @@ Public Class RuleTests
         Directory.CreateDirectory(Path.Combine(mstrFolder, "sub"))
         File.WriteAllText(Path.Combine(mstrFolder, "a.txt"), "a")
 
-        ExceptionNotifier.ClearDirectory(mstrFolder)
+        SetupHelpers.ClearDirectory(mstrFolder)
 
         Assert.True(Directory.Exists(mstrFolder))
         Assert.Empty(Directory.GetFileSystemEntries(mstrFolder))
@@ -81,35 +81,35 @@ Public Class RuleTests
 
     <Fact>
     Public Sub OnlyRootedPathsWithoutInvalidCharactersAreValid()
-        Assert.True(ExceptionNotifier.IsValidPath(mstrFolder))
-        Assert.False(ExceptionNotifier.IsValidPath("RallaLin"))
-        Assert.False(ExceptionNotifier.IsValidPath(""))
-        Assert.False(ExceptionNotifier.IsValidPath(mstrFolder & ChrW(0)))
+        Assert.True(SetupHelpers.IsValidPath(mstrFolder))
+        Assert.False(SetupHelpers.IsValidPath("RallaLin"))
+        Assert.False(SetupHelpers.IsValidPath(""))
+        Assert.False(SetupHelpers.IsValidPath(mstrFolder & ChrW(0)))
     End Sub
 
     <Fact>
     Public Sub AnInstallFolderPassesTheCheckWhereItsParentExists()
-        Assert.True(ExceptionNotifier.DirectoryExists(Path.Combine(mstrFolder, "RallaLin")))
-        Assert.False(ExceptionNotifier.DirectoryExists(Path.Combine(mstrFolder, "missing", "RallaLin")))
+        Assert.True(SetupHelpers.DirectoryExists(Path.Combine(mstrFolder, "RallaLin")))
+        Assert.False(SetupHelpers.DirectoryExists(Path.Combine(mstrFolder, "missing", "RallaLin")))
     End Sub
 
     <Fact>
     Public Sub SettingsComeFromTheConfigOrTheDefault()
-        Assert.True(ExceptionNotifier.GetSetting(Of Boolean)("AutoExec", False))
-        Assert.Equal("/opt/RallaLin", ExceptionNotifier.GetSetting(Of String)("ProgramFiles64", "/opt/RallaLin"))
+        Assert.True(SetupHelpers.GetSetting(Of Boolean)("AutoExec", False))
+        Assert.Equal("/opt/RallaLin", SetupHelpers.GetSetting(Of String)("ProgramFiles64", "/opt/RallaLin"))
     End Sub
 
     <Fact>
     Public Sub CommandLineArgumentsAreFoundIgnoringCase()
         Dim strArgument As String = Environment.GetCommandLineArgs()(1)
-        Assert.True(ExceptionNotifier.HasCommandLineArgument(strArgument.ToUpperInvariant()))
-        Assert.False(ExceptionNotifier.HasCommandLineArgument("ReleaseMode"))
+        Assert.True(SetupHelpers.HasCommandLineArgument(strArgument.ToUpperInvariant()))
+        Assert.False(SetupHelpers.HasCommandLineArgument("ReleaseMode"))
     End Sub
 
     <Fact>
     Public Sub ShortcutNamesItsTarget()
         Dim strShortcut As String = Path.Combine(mstrFolder, "RallaLin Recorder.lnk")
-        ExceptionNotifier.CreateShortcut(strShortcut, "/opt/RallaLin/RallaLin.exe")
+        SetupHelpers.CreateShortcut(strShortcut, "/opt/RallaLin/RallaLin.exe")
         Assert.Contains("/opt/RallaLin/RallaLin.exe", File.ReadAllText(strShortcut))
     End Sub
 

@@ -12,7 +12,7 @@ Namespace ErrorReporting
 
         ''' <summary>
         ''' Writes the version and full exception text to the console in silent mode, or to a dialog
-        ''' otherwise. Both modes then call ExceptionNotifier.Terminate.
+        ''' otherwise. Both modes then call SetupHelpers.Terminate.
         ''' </summary>
         Friend Shared Sub ShowError(objException As Exception)
             Dim strMessage As String = "UNHANDLED EXCEPTION"
@@ -25,7 +25,7 @@ Namespace ErrorReporting
                 MessageBox.Show(strMessage, "Unhandled Exception", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
-            ExceptionNotifier.Terminate()
+            SetupHelpers.Terminate()
         End Sub
 
     End Class

@@ -46,18 +46,18 @@ Friend Module SetupLauncher
       InitializeLanguage()
 
       'リリースモード
-      Dim blnReleaseMode As Boolean = ExceptionNotifier.HasCommandLineArgument("ReleaseMode")
+      Dim blnReleaseMode As Boolean = SetupHelpers.HasCommandLineArgument("ReleaseMode")
       ErrorReporter.SetSilentMode(blnReleaseMode)
 
-      Dim blnDebugMode As Boolean = ExceptionNotifier.HasCommandLineArgument("DebugMode")
+      Dim blnDebugMode As Boolean = SetupHelpers.HasCommandLineArgument("DebugMode")
 
       '必要なフレームワークがインストールされているか確認
       CheckFramework()
 
       'ヘルプ表示
-      If ExceptionNotifier.HasCommandLineArgument("/?") OrElse ExceptionNotifier.HasCommandLineArgument("/help") Then
+      If SetupHelpers.HasCommandLineArgument("/?") OrElse SetupHelpers.HasCommandLineArgument("/help") Then
         MessageBox.Show("使用方法: Setup.exe [ReleaseMode] [DebugMode]", "RallaLin Setup (" + strCurrentVersion + ")", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        ExceptionNotifier.ExitApplication()
+        SetupHelpers.ExitApplication()
       End If
 
       strInstallDir = String.Empty
@@ -78,10 +78,10 @@ Friend Module SetupLauncher
       Select Case enmInstallMode
         Case InstallMode.None
           '新規インストール
-          strInstallDir = ExceptionNotifier.GetSetting(Of String)("ProgramFiles64", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\RallaLin")
-          blnConvertOldBin = ExceptionNotifier.GetSetting(Of Boolean)("ConvertOldBin", False)
-          blnAutoExec = ExceptionNotifier.GetSetting(Of Boolean)("AutoExec", True)
-          blnExitWithoutExec = ExceptionNotifier.GetSetting(Of Boolean)("ExitWithoutExec", False)
+          strInstallDir = SetupHelpers.GetSetting(Of String)("ProgramFiles64", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\RallaLin")
+          blnConvertOldBin = SetupHelpers.GetSetting(Of Boolean)("ConvertOldBin", False)
+          blnAutoExec = SetupHelpers.GetSetting(Of Boolean)("AutoExec", True)
+          blnExitWithoutExec = SetupHelpers.GetSetting(Of Boolean)("ExitWithoutExec", False)
         Case InstallMode.Native, InstallMode.Wow6432
           'インストール済み
           strInstallDir = CStr(regKey.GetValue("InstallDir", String.Empty))
@@ -144,7 +144,7 @@ Friend Module SetupLauncher
     '二重起動をチェックする
     If mobjMutex.WaitOne(0, False) = False Then
       MessageBox.Show("すでに起動しています", "RallaLin", MessageBoxButtons.OK, MessageBoxIcon.Information)
-      ExceptionNotifier.ExitApplication()
+      SetupHelpers.ExitApplication()
     End If
   End Sub
 
@@ -158,15 +158,15 @@ Friend Module SetupLauncher
   Private Sub CheckFramework()
 
     'OSのバージョンチェック
-    If ExceptionNotifier.IsWindowsXpSp3OrLater() = False Then
+    If SetupHelpers.IsWindowsXpSp3OrLater() = False Then
       MessageBox.Show(LocalizationManager.Instance().Translate("MES_CIN_1003"), "RallaLin", MessageBoxButtons.OK, MessageBoxIcon.Error)
-      ExceptionNotifier.ExitApplication()
+      SetupHelpers.ExitApplication()
     End If
 
     '.NET 4.5.2のランタイムチェック
-    If ExceptionNotifier.Is452OrLater() = False Then
+    If SetupHelpers.Is452OrLater() = False Then
       MessageBox.Show(String.Format(LocalizationManager.Instance().Translate("MES_CIN_1004"), "4.5.2"), "RallaLin", MessageBoxButtons.OK, MessageBoxIcon.Error)
-      ExceptionNotifier.ExitApplication()
+      SetupHelpers.ExitApplication()
     End If
 
     'Windows Vistaより前のOSの場合は続行するか確認する
@@ -180,7 +180,7 @@ Friend Module SetupLauncher
              LocalizationManager.Instance().Translate("MES_CIN_1012")
 
       If MessageBox.Show(strMessage, "RallaLin", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
-        ExceptionNotifier.ExitApplication()
+        SetupHelpers.ExitApplication()
       End If
     End If
   End Sub
@@ -196,20 +196,20 @@ Friend Module SetupLauncher
     Dim strExeDir As String
 
     'exeファイルからdllを抽出する場合
-    Dim strTmpDir As String = ExceptionNotifier.GetTempPath() + "DLL"
+    Dim strTmpDir As String = SetupHelpers.GetTempPath() + "DLL"
 
     'フォルダ作成
-    ExceptionNotifier.DeleteDirectory(strTmpDir)
-    ExceptionNotifier.CreateDirectory(strTmpDir)
+    SetupHelpers.DeleteDirectory(strTmpDir)
+    SetupHelpers.CreateDirectory(strTmpDir)
 
     'DLLの書き込み
-    ExceptionNotifier.ExtractZip(LocalizedResources.DllZip, strTmpDir)
+    SetupHelpers.ExtractZip(LocalizedResources.DllZip, strTmpDir)
 
     strExeDir = Path.GetDirectoryName(Application.ExecutablePath)
 
     '実行フォルダ内の同名ファイルを削除
     For Each strFilePath As String In Directory.GetFiles(strTmpDir)
-      ExceptionNotifier.DeleteFile(strExeDir + "\" + Path.GetFileName(strFilePath))
+      SetupHelpers.DeleteFile(strExeDir + "\" + Path.GetFileName(strFilePath))
     Next
   End Sub
 
@@ -226,7 +226,7 @@ Friend Module SetupLauncher
   Public Function ResolveAssembly(ByVal sender As Object, ByVal args As ResolveEventArgs) As Assembly
     Try
       Dim assmName As AssemblyName
-      Dim strTmpDir As String = ExceptionNotifier.GetTempPath() + "DLL"
+      Dim strTmpDir As String = SetupHelpers.GetTempPath() + "DLL"
       assmName = New AssemblyName(args.Name)
       If System.IO.File.Exists(strTmpDir + "\" + assmName.Name + ".dll") = True Then
         Return System.Reflection.Assembly.LoadFile(strTmpDir + "\" + assmName.Name + ".dll")
@@ -360,7 +360,7 @@ Friend Module SetupLauncher
       blnAddStartMenu = CType(args(4), Boolean)
       blnExitWithoutExec = CType(args(5), Boolean)
 
-      If ExceptionNotifier.DirectoryExists(strInstallDir) = False Then
+      If SetupHelpers.DirectoryExists(strInstallDir) = False Then
         Throw New ApplicationException("インストール先のディレクトリが存在しません（" + strInstallDir + "）")
       End If
 
@@ -368,7 +368,7 @@ Friend Module SetupLauncher
       strProgramFilePath = strInstallDir + "\RallaLin.exe"
 
       '実行中の処理をすべて止めます。
-      ExceptionNotifier.StopRunningProcesses()
+      SetupHelpers.StopRunningProcesses()
 
       '分岐
       Select Case enmInstallMode
@@ -376,7 +376,7 @@ Friend Module SetupLauncher
           '新規インストール
         Case InstallMode.Native
           'インストールフォルダ内のファイルを削除
-          ExceptionNotifier.ClearDirectory(strInstallDir)
+          SetupHelpers.ClearDirectory(strInstallDir)
         Case InstallMode.Wow6432
           '32ビット領域のインストール情報を削除
           Using regBase = Microsoft.Win32.RegistryKey.OpenBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, Microsoft.Win32.RegistryView.Registry32)
@@ -387,7 +387,7 @@ Friend Module SetupLauncher
           End Using
           If strInstallDir.StartsWith(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86)) Then
             '古いインストールを削除してProgramFilesへ移す
-            ExceptionNotifier.StartProcess(RuntimeEnvironment.GetRuntimeDirectory() + "RegAsm.exe", "/unregister """ + strProgramFilePath + """", True)
+            SetupHelpers.StartProcess(RuntimeEnvironment.GetRuntimeDirectory() + "RegAsm.exe", "/unregister """ + strProgramFilePath + """", True)
             If FirewallManager.Instance().AllowsExceptions(ComponentKind.FirewallProfile.DomainProfile) Then
               FirewallManager.Instance().RemoveApplication(ComponentKind.FirewallProfile.DomainProfile, strProgramFilePath)
             End If
@@ -397,7 +397,7 @@ Friend Module SetupLauncher
             If FirewallManager.Instance().AllowsExceptions(ComponentKind.FirewallProfile.PublicProfile) Then
               FirewallManager.Instance().RemoveApplication(ComponentKind.FirewallProfile.PublicProfile, strProgramFilePath)
             End If
-            ExceptionNotifier.DeleteDirectory(strInstallDir)
+            SetupHelpers.DeleteDirectory(strInstallDir)
             strInstallDir = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\RallaLin"
             strProgramFilePath = strInstallDir + "\RallaLin.exe"
           End If
@@ -406,32 +406,32 @@ Friend Module SetupLauncher
       mobjBackgroundWorker.ReportProgress(10)
 
       'プログラムファイルの展開
-      ExceptionNotifier.CreateDirectory(strInstallDir)
-      ExceptionNotifier.ExtractZip(LocalizedResources.ProgramZip, strInstallDir)
+      SetupHelpers.CreateDirectory(strInstallDir)
+      SetupHelpers.ExtractZip(LocalizedResources.ProgramZip, strInstallDir)
 
       '登録
-      objProcess = ExceptionNotifier.StartProcess(RuntimeEnvironment.GetRuntimeDirectory() + "RegAsm.exe", "/codebase """ + strProgramFilePath + """", False)
+      objProcess = SetupHelpers.StartProcess(RuntimeEnvironment.GetRuntimeDirectory() + "RegAsm.exe", "/codebase """ + strProgramFilePath + """", False)
 
       'アンインストーラの配置
-      ExceptionNotifier.WriteBinaryFile(LocalizedResources.UninstallBat, strInstallDir + "\Uninstall.bat")
+      SetupHelpers.WriteBinaryFile(LocalizedResources.UninstallBat, strInstallDir + "\Uninstall.bat")
 
       mobjBackgroundWorker.ReportProgress(20)
 
       'ユーティリティの展開
-      ExceptionNotifier.CreateDirectory(strInstallDir + "\Utility")
-      ExceptionNotifier.ExtractZip(LocalizedResources.UtilityZip, strInstallDir + "\Utility")
-      ExceptionNotifier.WriteTextFile(LocalizedResources.GetStringResource1(), strInstallDir + "\Utility\Install.bat")
-      ExceptionNotifier.WriteTextFile(LocalizedResources.GetStringResource2(), strInstallDir + "\Utility\Uninstall.bat")
+      SetupHelpers.CreateDirectory(strInstallDir + "\Utility")
+      SetupHelpers.ExtractZip(LocalizedResources.UtilityZip, strInstallDir + "\Utility")
+      SetupHelpers.WriteTextFile(LocalizedResources.GetStringResource1(), strInstallDir + "\Utility\Install.bat")
+      SetupHelpers.WriteTextFile(LocalizedResources.GetStringResource2(), strInstallDir + "\Utility\Uninstall.bat")
 
       mobjBackgroundWorker.ReportProgress(30)
 
-      ExceptionNotifier.CreateDirectory(strInstallDir + "\HidePrg")
-      ExceptionNotifier.ExtractZip(LocalizedResources.HidePrgZip, strInstallDir + "\HidePrg")
+      SetupHelpers.CreateDirectory(strInstallDir + "\HidePrg")
+      SetupHelpers.ExtractZip(LocalizedResources.HidePrgZip, strInstallDir + "\HidePrg")
 
       mobjBackgroundWorker.ReportProgress(40)
 
       strCommonProgramFilesPath = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\RallaLin"
-      ExceptionNotifier.CreateDirectory(strCommonProgramFilesPath)
+      SetupHelpers.CreateDirectory(strCommonProgramFilesPath)
 
       '権限を与える
       objDirInfo = New DirectoryInfo(strCommonProgramFilesPath)
@@ -442,24 +442,24 @@ Friend Module SetupLauncher
 
       mobjBackgroundWorker.ReportProgress(50)
 
-      strClientDir = ExceptionNotifier.GetLoginUserAppDataPath() + "\RallaLin"
-      ExceptionNotifier.CreateDirectory(strClientDir)
+      strClientDir = SetupHelpers.GetLoginUserAppDataPath() + "\RallaLin"
+      SetupHelpers.CreateDirectory(strClientDir)
 
-      ExceptionNotifier.WriteFile(strClientDir + "\RallaLin.ini", "https://www.recorder-vendor.example/")
-      ExceptionNotifier.CreateShortcut(strClientDir + "\RallaLin Recorder.lnk", strProgramFilePath)
+      SetupHelpers.WriteFile(strClientDir + "\RallaLin.ini", "https://www.recorder-vendor.example/")
+      SetupHelpers.CreateShortcut(strClientDir + "\RallaLin Recorder.lnk", strProgramFilePath)
 
       mobjBackgroundWorker.ReportProgress(60)
 
       'ショートカット作成(デスクトップ)
       If blnAddDesktop OrElse
         System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) + "\RallaLin Recorder.lnk") Then
-        ExceptionNotifier.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) + "\RallaLin Recorder.lnk", strProgramFilePath)
+        SetupHelpers.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) + "\RallaLin Recorder.lnk", strProgramFilePath)
       End If
 
       'ショートカット作成(スタートアップ)
       If blnAddStartMenu OrElse
         System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\RallaLin Recorder.lnk") Then
-        ExceptionNotifier.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\RallaLin Recorder.lnk", strProgramFilePath)
+        SetupHelpers.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\RallaLin Recorder.lnk", strProgramFilePath)
       End If
 
       mobjBackgroundWorker.ReportProgress(70)

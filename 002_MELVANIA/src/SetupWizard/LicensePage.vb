@@ -73,7 +73,7 @@ Partial Friend Class LicensePage
         Try
             ' Updates skip the path check. Otherwise an invalid path opens the
             ' settings and focuses the path box instead of raising InstallRequested.
-            If Not Me._isUpdate AndAlso Not ExceptionNotifier.IsValidPath(Me.InstallationPath) Then
+            If Not Me._isUpdate AndAlso Not SetupHelpers.IsValidPath(Me.InstallationPath) Then
                 MessageBox.Show(Me, LocalizationManager.Instance.Translate(""), Me.Parent.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Me.ShowSettings()
                 Me.txtInstallationPath.Focus()

@@ -5,7 +5,7 @@ Imports System.IO.Compression
 ''' <summary>
 ''' The program's helpers for the command line, settings, system checks, files and processes.
 ''' </summary>
-Friend NotInheritable Class ExceptionNotifier
+Friend NotInheritable Class SetupHelpers
 
     ''' <summary>
     ''' The program that the install places, without its extension.
