@@ -119,8 +119,8 @@ Friend Module SetupLauncher
       '前面に表示
       AppStartup.BringToFront()
 
-      Using clsFRM As New SetupForm(strCurrentVersion, enmInstallMode, blnDebugMode, strInstallDir, blnConvertOldBin, blnAutoExec, blnExitWithoutExec, mobjBackgroundWorker)
-        clsFRM.ShowDialog()
+      Using frmSetup As New SetupForm(strCurrentVersion, enmInstallMode, blnDebugMode, strInstallDir, blnConvertOldBin, blnAutoExec, blnExitWithoutExec, mobjBackgroundWorker)
+        frmSetup.ShowDialog()
       End Using
 
     Catch ex As Exception

@@ -173,9 +173,9 @@ Partial Friend Class LicensePage
 
         Me.mnuLanguages.Items.Add(New ToolStripSeparator)
 
-        Dim ts As ToolStripButton = New ToolStripButton("Weitere Sprachen...")
-        AddHandler ts.Click, AddressOf Language_MenuItemClick
-        Me.mnuLanguages.Items.Add(ts)
+        Dim buttonMoreLanguages As ToolStripButton = New ToolStripButton("Weitere Sprachen...")
+        AddHandler buttonMoreLanguages.Click, AddressOf Language_MenuItemClick
+        Me.mnuLanguages.Items.Add(buttonMoreLanguages)
         RebuildTexts()
     End Sub
 
@@ -216,8 +216,8 @@ Partial Friend Class LicensePage
             If IsNothing(DirectCast(sender, ToolStripButton).Tag) Then
                 LocalizationManager.Instance.OpenLink()
             Else
-                Dim l As LanguagePack = DirectCast(DirectCast(sender, ToolStripButton).Tag, LanguagePack)
-                LocalizationManager.Instance.SetCulture(l.CultureCode)
+                Dim lang As LanguagePack = DirectCast(DirectCast(sender, ToolStripButton).Tag, LanguagePack)
+                LocalizationManager.Instance.SetCulture(lang.CultureCode)
                 RebuildTexts()
             End If
 
